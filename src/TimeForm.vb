@@ -10,11 +10,6 @@ Public Class TimeForm
 
     End Sub
 
-    Private intHours, intMinutes As Integer
-    Private intHours2, intMinutes2 As Integer
-    Private intTimeDiff As Integer
-    Private MinIn1, MinIn2 As Integer
-
     Shared Sub Main()
         System.Windows.Forms.Application.Run(New TimeForm())
     End Sub
