@@ -64,18 +64,14 @@ Public Class TimeForm
     Private Function MinutesIn(ByVal intHours As Integer, ByVal intMinutes As Integer) As Integer
 
         Try
-            Dim intDay As Integer
-            intDay = intHours * 60 + intMinutes
-            MinutesIn = intDay
+            MinutesIn = intHours * 60 + intMinutes
             Exit Function
         Catch exceptionObject As Exception
             MsgBox("An Error Has Occurred: " & exceptionObject.Message, vbInformation, "Time time time")
         End Try
 
         Try
-            Dim intCounter As Integer
-            intCounter = intHours * 60 + intMinutes
-            MinutesIn = intCounter
+            MinutesIn = intHours * 60 + intMinutes
         Catch exceptionObject As Exception
             MsgBox("An Error Has Occurred: " & exceptionObject.Message, vbInformation, "Time time time")
         End Try
