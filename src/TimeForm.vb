@@ -33,7 +33,7 @@ Public Class TimeForm
     ''' minutes prompt. A bad minutes entry keeps the hours already set. CInt rounds fractional
     ''' input, e.g. "1.5" gives 2.
     ''' </summary>
-    Private Sub InTwo(ByRef intHours As Integer, ByRef IntMinutes As Integer)
+    Private Sub InputTime(ByRef intHours As Integer, ByRef intMinutes As Integer)
         Dim strInput As String
 
         strInput = InputBox("Enter the Hours:")
@@ -42,7 +42,7 @@ Public Class TimeForm
 
             strInput = InputBox("Enter the Minutes:")
             If IsNumeric(strInput) Then
-                IntMinutes = CInt(strInput)
+                intMinutes = CInt(strInput)
 
             Else
 
@@ -85,16 +85,16 @@ Public Class TimeForm
 
     Private Sub CalculateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculateButton.Click
 
-        Dim intHour1, intHOur2 As Integer
+        Dim intHour1, intHour2 As Integer
         Dim intMin1, intMin2 As Integer
         Dim intDifference As Integer
 
 
         ' A rejected entry still counts as 0, because the calculation runs regardless.
-        InTwo(intHour1, intMin1)
-        InTwo(intHOur2, intMin2)
+        InputTime(intHour1, intMin1)
+        InputTime(intHour2, intMin2)
 
-        intDifference = TimeDifferenceInMins(intHour1, intMin1, intHOur2, intMin2)
+        intDifference = TimeDifferenceInMins(intHour1, intMin1, intHour2, intMin2)
         ' Replaces the label's "Difference In Minutes:" caption with the bare number.
         TimeLabel.Text = CStr(intDifference)
 
